@@ -5,7 +5,7 @@ Partial Public NotInheritable Class MainForm2
     ''' Fills the photo first, then the detail text. The steps are independent: the outcome of
     ''' the photo step never decides which detail branch runs.
     ''' </summary>
-    Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _comboCountry.SelectedIndexChanged
         ' When the value read from the selection control equals the stored flag, the photo box
         ' gets Nothing and no picture is shown. The detail step below still runs in that case,
         ' because it sits outside this If.

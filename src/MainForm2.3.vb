@@ -12,7 +12,7 @@ Partial Public Class MainForm2
         End Try
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
         Try
-            Dim pc As New XmlRequestSender(MotherBoardID.Text, HarddiskID.Text, VolumeSerial.Text, ProcessorID.Text)
+            Dim pc As New XmlRequestSender(_comboCountry.Text, _afmSearchBox.Text, _afmUserBox.Text, _comboCountry.Text)
             Dim aut As New UpdateChecker(pc.Send())
             Dim fingerprinting_id As String = aut.get_fingerprining_id()
 
@@ -31,7 +31,7 @@ Partial Public Class MainForm2
             ' The server-problem text and an empty value both pass. Any other value stops here, so
             ' changing that wording on the server changes this branch.
             If Replace(en_fingerprinting_id, ResourceStrings.GetString(10608), "") <> "We have a problem with our server. Please try again later." And Replace(en_fingerprinting_id, ResourceStrings.GetString(10608), "") <> "" Then
-                MessageBox.Show(ResourceStrings.GetString(11643) & VolumeSerial.Text & ResourceStrings.GetString(11674) & en_fingerprinting_id & ResourceStrings.GetString(11753), ResourceStrings.GetString(11758), MessageBoxButtons.OK, MessageBoxIcon.[Error])
+                MessageBox.Show(ResourceStrings.GetString(11643) & _afmUserBox.Text & ResourceStrings.GetString(11674) & en_fingerprinting_id & ResourceStrings.GetString(11753), ResourceStrings.GetString(11758), MessageBoxButtons.OK, MessageBoxIcon.[Error])
                 Return
 
             End If
@@ -42,7 +42,7 @@ Partial Public Class MainForm2
 
             ' Only a status equal to ResourceStrings 11799, or empty, continues.
             If Replace(license_status, ResourceStrings.GetString(10608), "") <> ResourceStrings.GetString(11799) And Replace(license_status, ResourceStrings.GetString(10608), "") <> "" Then
-                MessageBox.Show(ResourceStrings.GetString(11643) & VolumeSerial.Text & ResourceStrings.GetString(11674) & en_fingerprinting_id & ResourceStrings.GetString(11753), ResourceStrings.GetString(11820), MessageBoxButtons.OK, MessageBoxIcon.[Error])
+                MessageBox.Show(ResourceStrings.GetString(11643) & _afmUserBox.Text & ResourceStrings.GetString(11674) & en_fingerprinting_id & ResourceStrings.GetString(11753), ResourceStrings.GetString(11820), MessageBoxButtons.OK, MessageBoxIcon.[Error])
                 Return
 
             End If
@@ -60,7 +60,7 @@ Partial Public Class MainForm2
                 ResourceStrings.GetString(12115) & CStr(aut.get_license_detail8()) &
                 ResourceStrings.GetString(12140) & CStr(aut.get_derived_detail(CStr(aut.get_license_detail8())))
 
-            ' Item failures are caught here, so the licence details still reach the label.
+            ' Item failures are caught here, so the licence details still reach the result box.
             Try
                 Dim item_values As New ArrayList()
                 item_values.Clear()
@@ -86,8 +86,8 @@ Partial Public Class MainForm2
             Catch ex As Exception
             End Try
 
-            ' Any earlier exception skips this line silently, leaving the label unchanged.
-            PersianDate1.Text = license_info
+            ' Any earlier exception skips this line silently, leaving the result box unchanged.
+            _resultBox.Text = license_info
 
         Catch ex As Exception
 

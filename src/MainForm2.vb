@@ -51,4 +51,13 @@ Partial Public NotInheritable Class MainForm2
 
     End Function
 
+    ''' <summary>
+    ''' Sends the VIES query when VIES is chosen and the country text is a two-letter code.
+    ''' </summary>
+    Private Sub HandleSearchClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _buttonSearch.Click
+        If _radioVies.Checked AndAlso CheckPageMatch("[A-Z]{2}") Then
+            CheckForUpdates()
+        End If
+    End Sub
+
 End Class
