@@ -157,10 +157,12 @@ Public NotInheritable Class PageDataService
     Friend Function ExtractSegment( ByVal startMarker As String, ByVal endMarker As String, ByVal text As String ) As String
         If ( Sentinel069.Apply( endMarker ) < FlagReader.GetInt( 7444 ) ) Then
             ExtractSegment = Sentinel109.Apply( text, LengthHelper.Apply( text, startMarker ) )
+            Return ExtractSegment
         End If
 
         If ( Sentinel069.Apply( startMarker ) < FlagReader.GetInt( 7448 ) ) Then
             ExtractSegment = Sentinel017.Apply( text, FlagReader.GetInt( 7452 ), LengthHelper.Apply( text, endMarker ) )
+            Return ExtractSegment
         End If
 
         Try
@@ -189,6 +191,7 @@ Public NotInheritable Class PageDataService
             ExceptionLogger.Invoke( ex )
             ErrorReporter.Invoke()
         End Try
+        client.Dispose()
         Return htmlResult
     End Function
     Friend Function ExtractPrefix( ByVal text As String ) As String

@@ -19,7 +19,7 @@ Public NotInheritable Class XmlRequestSender
     End Function
 
     Private Function SendRequest(countryCode As String, vatNumber As String, requesterVatNumber As String, requesterCountryCode As String) As String
-        Net.ServicePointManager.SecurityProtocol = CType(CType(48, Short), Net.SecurityProtocolType)
+        Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
         Dim envelope As Xml.XmlDocument = CreateEnvelope(countryCode, vatNumber, requesterVatNumber, requesterCountryCode)
         Dim request As Net.HttpWebRequest = CreateWebRequest("http://vies.europa.eu/services/checkVatService", "POST")
         WriteEnvelope(envelope, request)

@@ -20,6 +20,7 @@ Public Class ViesQueryTests
         Assert.Equal("", reply.get_license_detail8())
         Assert.Equal("name", reply.get_derived_detail("Beispiel Handel GmbH"))
         Assert.Equal(reply.get_item_names().IndexOf("name"), reply.get_item_values().IndexOf("Beispiel Handel GmbH"))
+        Assert.Equal(Net.SecurityProtocolType.Tls12, Net.ServicePointManager.SecurityProtocol)
     End Sub
 
     <Fact>
