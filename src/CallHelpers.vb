@@ -1,4 +1,4 @@
-' The small helpers through which MainForm2 and PageDataService make their framework calls.
+' The small helpers through which PageDataService makes their framework calls.
 Imports System.Data.SqlClient
 Imports System.Net
 Imports System.Text
@@ -19,10 +19,6 @@ End Class
 Friend NotInheritable Class CharCounter
     Friend Shared Function Invoke(left As String, right As String, textCompare As Boolean) As Integer
         Return Operators.CompareString(left, right, textCompare)
-    End Function
-
-    Friend Shared Function Compare(left As String, right As String, textCompare As Boolean) As Integer
-        Return Invoke(left, right, textCompare)
     End Function
 End Class
 
@@ -50,18 +46,6 @@ Friend NotInheritable Class ConnectionStringSetter
     End Sub
 End Class
 
-Friend NotInheritable Class ControlAccessor
-    Friend Shared Function Invoke(form As MainForm2) As ComboBox
-        Return form._comboCountry
-    End Function
-End Class
-
-Friend NotInheritable Class ControlLookup
-    Friend Shared Function Invoke(combo As ComboBox) As String
-        Return combo.Text
-    End Function
-End Class
-
 Friend NotInheritable Class CryptoTransform
     Friend Shared Function Apply(encoding As Encoding, text As String) As Byte()
         Return encoding.GetBytes(text)
@@ -84,18 +68,6 @@ Friend NotInheritable Class ExceptionLogger
     Friend Shared Sub Invoke(ex As Exception)
         ProjectData.SetProjectError(ex)
     End Sub
-End Class
-
-Friend NotInheritable Class ImageAssigner
-    Friend Shared Sub Invoke(picture As PictureBox, image As Image)
-        picture.Image = image
-    End Sub
-End Class
-
-Friend NotInheritable Class ImageListFinder
-    Friend Shared Function Invoke(form As MainForm2) As ImageList
-        Return form._flagImages
-    End Function
 End Class
 
 Friend NotInheritable Class LeftPartReader
@@ -122,12 +94,6 @@ Friend NotInheritable Class MidPartReader
     End Function
 End Class
 
-Friend NotInheritable Class ParentFormFinder
-    Friend Shared Function Invoke(form As MainForm2) As TextBox
-        Return form._countryDescBox
-    End Function
-End Class
-
 Friend NotInheritable Class PositionFinder
     Friend Shared Function Invoke(text As String, find As String, compare As CompareMethod) As Integer
         Return Strings.InStr(text, find, compare)
@@ -143,18 +109,6 @@ End Class
 Friend NotInheritable Class Sentinel004
     Friend Shared Function Apply(command As SqlCommand) As SqlDataReader
         Return command.ExecuteReader()
-    End Function
-End Class
-
-Friend NotInheritable Class Sentinel010
-    Friend Shared Function Invoke(combo As ComboBox) As Integer
-        Return combo.SelectedIndex
-    End Function
-End Class
-
-Friend NotInheritable Class Sentinel014
-    Friend Shared Function Invoke(form As MainForm2) As PictureBox
-        Return form._countryPicture
     End Function
 End Class
 
@@ -174,18 +128,6 @@ Friend NotInheritable Class Sentinel025
     Friend Shared Function Apply(list As ArrayList, value As Object) As Integer
         Return list.Add(value)
     End Function
-End Class
-
-Friend NotInheritable Class Sentinel026
-    Friend Shared Function Invoke(images As ImageList) As ImageList.ImageCollection
-        Return images.Images
-    End Function
-End Class
-
-Friend NotInheritable Class Sentinel035
-    Friend Shared Sub Invoke(box As TextBox, text As String)
-        box.Text = text
-    End Sub
 End Class
 
 Friend NotInheritable Class Sentinel037
@@ -236,12 +178,6 @@ Friend NotInheritable Class Sentinel086
     End Function
 End Class
 
-Friend NotInheritable Class Sentinel100
-    Friend Shared Sub Invoke(box As TextBox)
-        box.Clear()
-    End Sub
-End Class
-
 Friend NotInheritable Class Sentinel101
     Friend Shared Function Apply(reader As SqlDataReader) As Boolean
         Return reader.Read()
@@ -269,12 +205,6 @@ End Class
 Friend NotInheritable Class Sentinel128
     Friend Shared Function Apply(builder As StringBuilder, index As Integer) As Char
         Return builder(index)
-    End Function
-End Class
-
-Friend NotInheritable Class Sentinel142
-    Friend Shared Function Invoke(images As ImageList.ImageCollection, key As String) As Image
-        Return images(key)
     End Function
 End Class
 

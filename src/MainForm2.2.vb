@@ -1,3 +1,4 @@
+Imports Microsoft.VisualBasic.CompilerServices
 Partial Public NotInheritable Class MainForm2
     Inherits System.Windows.Forms.Form
 
@@ -5,102 +6,91 @@ Partial Public NotInheritable Class MainForm2
     ''' Fills the photo first, then the detail text. The steps are independent: the outcome of
     ''' the photo step never decides which detail branch runs.
     ''' </summary>
-    Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _comboCountry.SelectedIndexChanged
-        ' When the value read from the selection control equals the stored flag, the photo box
-        ' gets Nothing and no picture is shown. The detail step below still runs in that case,
-        ' because it sits outside this If.
-        If Sentinel010.Invoke(ControlAccessor.Invoke(Me)) = FlagReader.GetValue(764) Then
-            ImageAssigner.Invoke(Sentinel014.Invoke(Me), Nothing)
+    Private Sub HandleCountryChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _comboCountry.SelectedIndexChanged
+        ' When the selected index equals the stored flag, the photo box gets Nothing and no
+        ' picture is shown. The detail step below still runs in that case, because it sits
+        ' outside this If.
+        If _comboCountry.SelectedIndex = FlagReader.GetValue(764) Then
+            _countryPicture.Image = Nothing
         Else
-            ' Read once and used only for the test below. Later steps read the control again,
-            ' so they see the same text only while the selection does not change during the
-            ' handler.
-            Dim selectedText As String = ControlLookup.Invoke(ControlAccessor.Invoke(Me))
             ' One entry is singled out before the general photo lookup. It gets the photo
             ' stored under another entry's key instead of under its own text.
-            If CharCounter.Compare(selectedText, ResourceStrings.GetString(2401), FlagReader.GetValue(768) <> 0) = FlagReader.GetValue(772) Then
-                Dim photoBox As PictureBox = Sentinel014.Invoke(Me)
-                Dim photos As ImageList.ImageCollection = Sentinel026.Invoke(ImageListFinder.Invoke(Me))
+            If Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2401), FlagReader.GetValue(768) <> 0) = FlagReader.GetValue(772) Then
                 ' The key passed here is the same resource string the detail chain tests as
                 ' another entry's name. Both entries show one picture but keep separate detail
                 ' text, and changing that key changes the photo for both.
-                ImageAssigner.Invoke(photoBox, Sentinel142.Invoke(photos, ResourceStrings.GetString(2319)))
+                _countryPicture.Image = _flagImages.Images(ResourceStrings.GetString(2319))
             Else
-                ' Both branches take the same photo box and the same image collection; only
-                ' the lookup value differs.
-                Dim photoBox As PictureBox = Sentinel014.Invoke(Me)
-                Dim photos As ImageList.ImageCollection = Sentinel026.Invoke(ImageListFinder.Invoke(Me))
-                ' Here the selected text itself is passed as the lookup value into the image
-                ' collection, where the branch above passes a fixed key.
-                ImageAssigner.Invoke(photoBox, Sentinel142.Invoke(photos, ControlLookup.Invoke(ControlAccessor.Invoke(Me))))
+                ' Here the selected text itself is the key into the image list, where the
+                ' branch above passes a fixed key.
+                _countryPicture.Image = _flagImages.Images(_comboCountry.Text)
             End If
         End If
 
         ' The fixed chain runs before the table and the first matching branch wins. An entry
         ' tested here never reaches the table, even if the table holds the same name with
-        ' other text. Each test reads the control again rather than reusing selectedText.
-        If CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2041), FlagReader.GetValue(776) <> 0) = FlagReader.GetValue(780) Then
-            ' Each branch passes its text to Sentinel035 together with the form that
-            ' ParentFormFinder returns, not with Me.
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3543))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2065), FlagReader.GetValue(784) <> 0) = FlagReader.GetValue(788) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3558))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2089), FlagReader.GetValue(792) <> 0) = FlagReader.GetValue(796) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3571))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2117), FlagReader.GetValue(800) <> 0) = FlagReader.GetValue(804) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3590))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2139), FlagReader.GetValue(808) <> 0) = FlagReader.GetValue(812) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3603))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2167), FlagReader.GetValue(816) <> 0) = FlagReader.GetValue(820) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3640))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2189), FlagReader.GetValue(824) <> 0) = FlagReader.GetValue(828) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3657))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2211), FlagReader.GetValue(832) <> 0) = FlagReader.GetValue(836) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3668))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2406), FlagReader.GetValue(840) <> 0) = FlagReader.GetValue(844) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3683))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2216), FlagReader.GetValue(848) <> 0) = FlagReader.GetValue(852) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3696))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2270), FlagReader.GetValue(856) <> 0) = FlagReader.GetValue(860) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3711))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2275), FlagReader.GetValue(864) <> 0) = FlagReader.GetValue(868) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3728))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2319), FlagReader.GetValue(872) <> 0) = FlagReader.GetValue(876) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3741))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2401), FlagReader.GetValue(880) <> 0) = FlagReader.GetValue(884) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3774))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2440), FlagReader.GetValue(888) <> 0) = FlagReader.GetValue(892) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3805))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2445), FlagReader.GetValue(896) <> 0) = FlagReader.GetValue(900) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3822))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2481), FlagReader.GetValue(904) <> 0) = FlagReader.GetValue(908) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3839))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2486), FlagReader.GetValue(912) <> 0) = FlagReader.GetValue(916) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3852))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2532), FlagReader.GetValue(920) <> 0) = FlagReader.GetValue(924) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3871))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2537), FlagReader.GetValue(928) <> 0) = FlagReader.GetValue(932) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3896))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2542), FlagReader.GetValue(936) <> 0) = FlagReader.GetValue(940) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3911))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2547), FlagReader.GetValue(944) <> 0) = FlagReader.GetValue(948) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3922))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2587), FlagReader.GetValue(952) <> 0) = FlagReader.GetValue(956) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3943))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2611), FlagReader.GetValue(960) <> 0) = FlagReader.GetValue(964) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3958))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2616), FlagReader.GetValue(968) <> 0) = FlagReader.GetValue(972) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3979))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2644), FlagReader.GetValue(976) <> 0) = FlagReader.GetValue(980) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(3996))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2668), FlagReader.GetValue(984) <> 0) = FlagReader.GetValue(988) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(4011))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2673), FlagReader.GetValue(992) <> 0) = FlagReader.GetValue(996) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(4028))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2678), FlagReader.GetValue(1000) <> 0) = FlagReader.GetValue(1004) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(4045))
-        ElseIf CharCounter.Compare(ControlLookup.Invoke(ControlAccessor.Invoke(Me)), ResourceStrings.GetString(2416), FlagReader.GetValue(1008) <> 0) = FlagReader.GetValue(1012) Then
-            Sentinel035.Invoke(ParentFormFinder.Invoke(Me), ResourceStrings.GetString(4066))
+        ' other text.
+        If Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2041), FlagReader.GetValue(776) <> 0) = FlagReader.GetValue(780) Then
+            ' Each branch puts its text in the country description box.
+            _countryDescBox.Text = ResourceStrings.GetString(3543)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2065), FlagReader.GetValue(784) <> 0) = FlagReader.GetValue(788) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3558)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2089), FlagReader.GetValue(792) <> 0) = FlagReader.GetValue(796) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3571)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2117), FlagReader.GetValue(800) <> 0) = FlagReader.GetValue(804) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3590)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2139), FlagReader.GetValue(808) <> 0) = FlagReader.GetValue(812) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3603)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2167), FlagReader.GetValue(816) <> 0) = FlagReader.GetValue(820) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3640)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2189), FlagReader.GetValue(824) <> 0) = FlagReader.GetValue(828) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3657)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2211), FlagReader.GetValue(832) <> 0) = FlagReader.GetValue(836) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3668)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2406), FlagReader.GetValue(840) <> 0) = FlagReader.GetValue(844) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3683)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2216), FlagReader.GetValue(848) <> 0) = FlagReader.GetValue(852) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3696)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2270), FlagReader.GetValue(856) <> 0) = FlagReader.GetValue(860) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3711)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2275), FlagReader.GetValue(864) <> 0) = FlagReader.GetValue(868) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3728)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2319), FlagReader.GetValue(872) <> 0) = FlagReader.GetValue(876) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3741)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2401), FlagReader.GetValue(880) <> 0) = FlagReader.GetValue(884) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3774)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2440), FlagReader.GetValue(888) <> 0) = FlagReader.GetValue(892) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3805)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2445), FlagReader.GetValue(896) <> 0) = FlagReader.GetValue(900) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3822)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2481), FlagReader.GetValue(904) <> 0) = FlagReader.GetValue(908) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3839)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2486), FlagReader.GetValue(912) <> 0) = FlagReader.GetValue(916) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3852)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2532), FlagReader.GetValue(920) <> 0) = FlagReader.GetValue(924) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3871)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2537), FlagReader.GetValue(928) <> 0) = FlagReader.GetValue(932) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3896)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2542), FlagReader.GetValue(936) <> 0) = FlagReader.GetValue(940) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3911)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2547), FlagReader.GetValue(944) <> 0) = FlagReader.GetValue(948) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3922)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2587), FlagReader.GetValue(952) <> 0) = FlagReader.GetValue(956) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3943)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2611), FlagReader.GetValue(960) <> 0) = FlagReader.GetValue(964) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3958)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2616), FlagReader.GetValue(968) <> 0) = FlagReader.GetValue(972) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3979)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2644), FlagReader.GetValue(976) <> 0) = FlagReader.GetValue(980) Then
+            _countryDescBox.Text = ResourceStrings.GetString(3996)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2668), FlagReader.GetValue(984) <> 0) = FlagReader.GetValue(988) Then
+            _countryDescBox.Text = ResourceStrings.GetString(4011)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2673), FlagReader.GetValue(992) <> 0) = FlagReader.GetValue(996) Then
+            _countryDescBox.Text = ResourceStrings.GetString(4028)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2678), FlagReader.GetValue(1000) <> 0) = FlagReader.GetValue(1004) Then
+            _countryDescBox.Text = ResourceStrings.GetString(4045)
+        ElseIf Operators.CompareString(_comboCountry.Text, ResourceStrings.GetString(2416), FlagReader.GetValue(1008) <> 0) = FlagReader.GetValue(1012) Then
+            _countryDescBox.Text = ResourceStrings.GetString(4066)
         Else
             ' In Visual Basic the number given to New String(n) is the upper bound, so
             ' subtracting one makes an array of exactly the stored count. Every index assigned
@@ -332,9 +322,6 @@ Partial Public NotInheritable Class MainForm2
             nameList(FlagReader.GetValue(1896)) = ResourceStrings.GetString(5176)
             nameList(FlagReader.GetValue(1900)) = ResourceStrings.GetString(5181)
             nameList(FlagReader.GetValue(1904)) = ResourceStrings.GetString(5186)
-            ' names refers to the same array as nameList, because assigning an array copies
-            ' only the reference. A change made through either name is seen through both.
-            Dim names As String() = nameList
 
             ' Built the same way as the name table but with its own stored count. This count
             ' must be at least the name count, or some index the loop can reach has no detail.
@@ -563,38 +550,34 @@ Partial Public NotInheritable Class MainForm2
             detailList(FlagReader.GetValue(2788)) = ResourceStrings.GetString(10303)
             detailList(FlagReader.GetValue(2792)) = ResourceStrings.GetString(10328)
             detailList(FlagReader.GetValue(2796)) = ResourceStrings.GetString(10341)
-            ' details refers to the same array as detailList; no copy is made.
-            Dim details As String() = detailList
 
             ' Contains checks the whole name table before the loop, using the default string
             ' equality, which is exact and case-sensitive. The loop below matches with
-            ' CharCounter.Compare and its own option flag, so the two tests need not agree.
+            ' Operators.CompareString and its own option flag, so the two tests need not agree.
             ' Only text that is exactly in the table reaches the loop; anything else goes to
             ' the else branch.
-            If names.Contains(ControlLookup.Invoke(ControlAccessor.Invoke(Me))) Then
+            If nameList.Contains(_comboCountry.Text) Then
                 ' The loop bounds come from the count of names, not of details. A match at an
-                ' index past the end of details raises IndexOutOfRangeException at
-                ' details(index).
-                Dim lastIndex As Integer = names.Count() - FlagReader.GetValue(2800)
+                ' index past the end of detailList raises IndexOutOfRangeException at
+                ' detailList(index).
+                Dim lastIndex As Integer = nameList.Length - FlagReader.GetValue(2800)
                 For index As Integer = FlagReader.GetValue(2804) To lastIndex Step FlagReader.GetValue(2816)
-                    ' The index found here is used for both arrays, so names and details must
-                    ' stay parallel: the detail for names(i) is always details(i). Adding or
+                    ' The index found here is used for both arrays, so the two tables must stay
+                    ' parallel: the detail for nameList(i) is always detailList(i). Adding or
                     ' removing an entry in one table without the same change in the other puts
                     ' wrong detail text on every name whose index it shifts.
-                    If CharCounter.Compare(names(index), ControlLookup.Invoke(ControlAccessor.Invoke(Me)), FlagReader.GetValue(2808) <> 0) = FlagReader.GetValue(2812) Then
-                        ' Table entries hand their text to the same Sentinel035 call as the
-                        ' fixed branches, so both kinds reach the same target the same way.
-                        Sentinel035.Invoke(ParentFormFinder.Invoke(Me), details(index))
+                    If Operators.CompareString(nameList(index), _comboCountry.Text, FlagReader.GetValue(2808) <> 0) = FlagReader.GetValue(2812) Then
+                        ' Table entries put their text in the same box as the fixed branches.
+                        _countryDescBox.Text = detailList(index)
                         ' Leaving at the first hit means that if two names compare equal, the
                         ' lower index decides the detail text. The later one is never shown.
                         Exit For
                     End If
                 Next
             Else
-                ' Reached only for text that is in neither the fixed chain nor the table. Per
-                ' the screen's description, this is where the detail field is cleared, so no
-                ' text from an earlier entry stays in it.
-                Sentinel100.Invoke(ParentFormFinder.Invoke(Me))
+                ' Reached only for text that is in neither the fixed chain nor the table. This is
+                ' where the detail field is cleared, so no text from an earlier entry stays in it.
+                _countryDescBox.Clear()
             End If
         End If
     End Sub
