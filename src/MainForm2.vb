@@ -19,22 +19,21 @@ Partial Public NotInheritable Class MainForm2
     ''' Tests the current text of the country combo against sPattern. A pattern that can match an
     ''' empty string, such as "[A-Z]*", also accepts empty text.
     ''' </summary>
-    Private Function CheckPageMatch(ByVal sPattern As String) As Boolean
+    Private Function CountryTextMatches(ByVal sPattern As String) As Boolean
         Dim b_Return As Boolean = False
 
         ' Any exception, such as an invalid pattern, leaves the result False. So does reading the
         ' combo before InitializeComponent has created it.
         Try
-            Dim sTextBox As String = (Me._comboCountry.Text)
-            Dim sExpression = sPattern
-            Dim re As Regex = New Regex(sExpression)
-            Dim match As Match = re.Match(sTextBox)
+            Dim countryText As String = Me._comboCountry.Text
+            Dim re As Regex = New Regex(sPattern)
+            Dim match As Match = re.Match(countryText)
 
             If match.Success = True Then
                 ' The leftmost match must cover the whole text, so only a full match returns True.
                 ' With pattern "[A-Z]{2}", "GR" passes but "GRX" fails because the match is just
                 ' "GR".
-                If match.Value <> sTextBox Then
+                If match.Value <> countryText Then
                     b_Return = False
                 Else
                     b_Return = True
@@ -55,7 +54,7 @@ Partial Public NotInheritable Class MainForm2
     ''' Sends the VIES query when VIES is chosen and the country text is a two-letter code.
     ''' </summary>
     Private Sub HandleSearchClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _buttonSearch.Click
-        If _radioVies.Checked AndAlso CheckPageMatch("[A-Z]{2}") Then
+        If _radioVies.Checked AndAlso CountryTextMatches("[A-Z]{2}") Then
             CheckForUpdates()
         End If
     End Sub
